@@ -57,11 +57,11 @@ Public Class frmConvertActivation
 
     Private Sub btnInstallationFolder_Click(sender As Object, e As EventArgs) Handles btnInstallationFolder.Click
 
-        Dim fileDialog As New FolderBrowserDialog
-        fileDialog.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\" & "Teltavel Coils 6.0"
+        Dim folderDialog As New FolderBrowserDialog
+        folderDialog.SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\" & "Teltavel Coils 6.0"
 
-        If fileDialog.ShowDialog() = DialogResult.OK Then
-            txtInstallationFolder.Text = fileDialog.SelectedPath
+        If folderDialog.ShowDialog() = DialogResult.OK Then
+            txtInstallationFolder.Text = folderDialog.SelectedPath
         End If
 
     End Sub
